@@ -20,7 +20,7 @@ namespace SqlServerProject1
                 cmd.Parameters.AddWithValue("@codice", (object)codice ?? string.Empty);
                 cmd.Connection = conn;
                 conn.Open();
-                risultato = cmd.ExecuteScalar().ToString();
+                risultato = (cmd.ExecuteScalar() ?? string.Empty).ToString();
                 conn.Close();
             }
             SqlString NomeR = new SqlString(risultato);
