@@ -15,13 +15,15 @@ namespace SqlServerProject1.Tests
             Execute("DROP TABLE IF EXISTS [dbo].[Regioni];" + File.ReadAllText(Path.Combine(AppContext.BaseDirectory, "Regioni.sql")));
         }
 
-        private static void Execute(string sql, string codice = null, string nome = null)
+        private static void Execute(string sql, params (string Name, string Value)[] parameters)
         {
             using (SqlConnection connection = new SqlConnection("context connection=true"))
             {
                 SqlCommand command = new SqlCommand { Connection = connection, CommandText = sql };
-                command.Parameters.AddWithValue("@codice", codice ?? "");
-                command.Parameters.AddWithValue("@nome", nome ?? "");
+                foreach ((string name, string value) in parameters)
+                {
+                    command.Parameters.AddWithValue(name, value);
+                }
                 connection.Open();
                 command.ExecuteNonQuery();
             }
@@ -29,7 +31,7 @@ namespace SqlServerProject1.Tests
 
         private static void AddRegion(string codice, string nome)
         {
-            Execute("INSERT INTO Regioni (CodRegione, NomeRegione) VALUES (@codice, @nome)", codice, nome);
+            Execute("INSERT INTO Regioni (CodRegione, NomeRegione) VALUES (@codice, @nome)", ("@codice", codice), ("@nome", nome));
         }
 
         [Fact]
