@@ -155,7 +155,7 @@ Public Class AnagraficaTableAdapter
         Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Note", Global.System.Data.SqlDbType.NVarChar, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "Note", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
         Me._adapter.UpdateCommand = New Global.System.Data.SqlClient.SqlCommand()
         Me._adapter.UpdateCommand.Connection = Me.Connection
-        Me._adapter.UpdateCommand.CommandText = "UPDATE [dbo].[Anagrafica] SET [Cognome] = @Cognome, [Nome] = @Nome, [DataNascita]"& _ 
+        Me._adapter.UpdateCommand.CommandText = "UPDATE [dbo].[Anagrafica] SET [Cognome] = @Cognome, [Nome] = @Nome, [CodiceFiscale] = @CodiceFiscale, [DataNascita]"& _ 
             " = @DataNascita, [Note] = @Note WHERE (([ID] = @Original_ID) AND ([Cognome] = @O"& _ 
             "riginal_Cognome) AND ([Nome] = @Original_Nome) AND ([CodiceFiscale] = @Original_"& _ 
             "CodiceFiscale) AND ([DataNascita] = @Original_DataNascita));"&Global.Microsoft.VisualBasic.ChrW(13)&Global.Microsoft.VisualBasic.ChrW(10)&"SELECT ID,"& _ 

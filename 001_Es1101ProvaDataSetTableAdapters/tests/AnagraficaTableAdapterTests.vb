@@ -48,11 +48,14 @@ Public Class AnagraficaTableAdapterTests
         Assert.Equal(1, adapter.Update(data))
         Assert.Equal(2, bianchi("ID"))
         rossi("Nome") = "Marco"
+        rossi("CodiceFiscale") = "RSSMRC80A01H501U"
         Assert.Equal(1, adapter.Update(CType(people, ProvaDataSet.AnagraficaDataTable)))
+        Assert.Equal(Of Object)("RSSMRC80A01H501U", rossi("CodiceFiscale"))
         bianchi.Delete()
         Assert.Equal(1, adapter.Update(New DataRow() {bianchi}))
         Dim saved As DataRow = Assert.Single(adapter.GetData().Rows.Cast(Of DataRow)())
         Assert.Equal(Of Object)("Marco", saved("Nome"))
+        Assert.Equal(Of Object)("RSSMRC80A01H501U", saved("CodiceFiscale"))
     End Sub
 
     <Fact>
