@@ -17,14 +17,13 @@ namespace SqlServerProject1
                 cmd.CommandText = "SELECT NomeRegione FROM Regioni WHERE CodRegione = @codice;";
                 // A null code is sent as an empty string, because AddWithValue with a null value
                 // leaves the parameter without a usable value and the command fails.
-                cmd.Parameters.AddWithValue("@codice", (object)codice ?? string.Empty);
+                cmd.Parameters.AddWithValue("@codice", codice ?? string.Empty);
                 cmd.Connection = conn;
                 conn.Open();
                 risultato = (cmd.ExecuteScalar() ?? string.Empty).ToString();
                 conn.Close();
             }
-            SqlString NomeR = new SqlString(risultato);
-            return NomeR;
+            return new SqlString(risultato);
         }
     }
 
